@@ -6,8 +6,8 @@ Module Results
         ' once.
         CalcExists = True
 
-        ' Text is appended to whatever RText already holds. Nothing here clears it, so a second
-        ' run without resetting RText puts two reports into one file.
+        ' A new report replaces whatever RText held, so the file holds one report.
+        RText = ""
         RText = RText & "TEECAAS Version 1.0" & vbCrLf
         ' StudyTitle is written unquoted, so a comma in it splits the title across two cells.
         RText = RText & "Study Name = " & StudyTitle & vbCrLf

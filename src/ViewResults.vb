@@ -41,8 +41,9 @@ Public Class ViewResults
             CloseButton.TabIndex = 0
         End If
 
-        ' The new report is appended to whatever RText already holds rather than replacing it.
+        ' The new report replaces whatever RText held, which may be an earlier report.
         If CalcExists = True Then
+            RText = ""
 
             ' Str always writes "." as the decimal separator and puts a leading space before
             ' non-negative numbers, which Trim removes. For example, 12.5 becomes " 12.5" and then
@@ -270,10 +271,8 @@ Public Class ViewResults
 
         'This Procedure Saves the Results File.
 
-        Dim S As StreamWriter
-        Dim monfont As Font
-
-        ' Any error from here on jumps to Ender with no message and nothing written.
+        ' Any error from here on, in WriteResults too, jumps to Ender with no message and nothing
+        ' written.
         On Error GoTo Ender
 
         ' Cleared so that cancelling the dialog leaves an empty name instead of the previous
@@ -286,18 +285,27 @@ Public Class ViewResults
         ' The dialog result is not checked. On cancel the empty FileName makes the StreamWriter
         ' constructor throw, and the error handler skips the write.
         SaveFileDialog1.ShowDialog()
-        ' Stores the chosen path in FileName, which is not declared in this method.
-        FileName = SaveFileDialog1.FileName
+        ' The chosen path stays in the dialog: the global FileName is the study's own.
+        WriteResults(SaveFileDialog1.FileName)
+
+Ender:
+    End Sub
+
+    ''' <summary>
+    ''' Writes the shown report to ResultsPath.
+    ''' </summary>
+    Friend Sub WriteResults(ByVal ResultsPath As String)
+        Dim S As StreamWriter
+        Dim monfont As Font
+
         ' Overwrites an existing file at this path. The text is written with the StreamWriter
         ' default encoding, UTF-8.
-        S = New StreamWriter(FileName)
+        S = New StreamWriter(ResultsPath)
         monfont = New Font("Courier New", 10, FontStyle.Regular)
         ' RText already ends with a line break, so WriteLine adds one more empty line at the end
         ' of the file.
         S.WriteLine(RText)
         S.Close()
-
-Ender:
     End Sub
 
     ''' <summary>

@@ -1,7 +1,7 @@
 Public Class StartTests
     <Fact>
     Public Sub MainWindowShowsTheSampleStudy()
-        Dim Form = MainWindow.Shown
+        Dim Form = MainWindow.Fresh()
         Assert.Equal("Sample Airport Study", Form.StudyTextBox.Text)
         Assert.Equal("20", Form.NumberYearsTextBox.Text)
         Assert.Equal("100", Form.TotalWeatherTextBox.Text)
