@@ -3,6 +3,9 @@
 ''' </summary>
 Public Class AGP
 
+    ' Set while values are loaded into the form, so that only a user's edit clears FileSaved.
+    Private Loading As Boolean
+
     Private Sub AGP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Labels and flags first, then the grid rows that the loads write into, then the data files
@@ -48,6 +51,68 @@ Public Class AGP
         CreateResults()
         SaveResults()
         OpenExcel()
+    End Sub
+
+    ''' <summary>
+    ''' A user's edit of any box or cell leaves the study unsaved.
+    ''' </summary>
+    Private Sub Input_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StudyTextBox.TextChanged, DescriptionTextBox.TextChanged, NumberYearsTextBox.TextChanged, ColdTextBox.TextChanged, NeutralTextBox.TextChanged, HotTextBox.TextChanged, JetFuelCostTextBox.TextChanged, AvgElecCostTextBox.TextChanged, AvgNatGasCostTextBox.TextChanged, Electric_CO2EFTextBox.TextChanged, Electric_COEFTextBox.TextChanged, Electric_VOCEFTextBox.TextChanged, Electric_NOxEFTextBox.TextChanged, NatGas_CO2EFTextBox.TextChanged, NatGas_COEFTextBox.TextChanged, NatGas_VOCEFTextBox.TextChanged, NatGas_NOxEFTextBox.TextChanged, LTOGatesGrid.CellValueChanged, OpGrid.CellValueChanged, APUEFGrid.CellValueChanged, POUPowerGrid.CellValueChanged, CentralPowerGrid.CellValueChanged, CentralBoilerPowerGrid.CellValueChanged, CapPOUGrid.CellValueChanged, CapCentralGrid.CellValueChanged, MaintGrid.CellValueChanged
+        If Not Loading Then FileSaved = False
+    End Sub
+
+    Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click
+        OpenFileDialog1.FileName = ""
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            FileName = OpenFileDialog1.FileName
+            OpenStudy()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Reads the study file named by FileName and shows it on every tab.
+    ''' </summary>
+    Friend Sub OpenStudy()
+        OpenFile()
+        Loading = True
+        LoadIntoGrids()
+        Loading = False
+    End Sub
+
+    ''' <summary>
+    ''' Saves to the study's own file, or asks for one where there is none yet.
+    ''' </summary>
+    Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
+        If FileName <> "" Then
+            ReadFromGrids()
+            SaveFile()
+        Else
+            SaveAsToolStripMenuItem_Click(sender, e)
+        End If
+    End Sub
+
+    Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
+        SaveFileDialog1.FileName = ""
+        If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
+            FileName = SaveFileDialog1.FileName
+            ReadFromGrids()
+            SaveFile()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Exit and the window's own close both come here. Yes saves as File > Save does, and the
+    ''' window stays open if that save did not happen.
+    ''' </summary>
+    Private Sub AGP_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        If Not FileSaved Then
+            Select Case MsgBox("Save the changes to this study?", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question)
+                Case MsgBoxResult.Yes
+                    SaveToolStripMenuItem_Click(sender, e)
+                    e.Cancel = Not FileSaved
+                Case MsgBoxResult.Cancel
+                    e.Cancel = True
+            End Select
+        End If
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
