@@ -115,6 +115,14 @@ Public Class AGP
         End If
     End Sub
 
+    Private Sub RegDistButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegDistButton.Click
+        RegDistFrm.Show()
+    End Sub
+
+    Private Sub UsersGuideToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UsersGuideToolStripMenuItem.Click
+        MsgBox(My.Resources.Users_Guide_for_TEECAAS, MsgBoxStyle.Information, "User's Guide")
+    End Sub
+
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
     End Sub

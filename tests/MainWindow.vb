@@ -6,6 +6,7 @@ Module MainWindow
     Friend Function Fresh() As AGP
         ChDir(Path.GetDirectoryName(GetType(MainWindow).Assembly.Location))
         Airport_Ground_Power.My.MyProject.Forms.ViewResults = Nothing
+        Airport_Ground_Power.My.MyProject.Forms.RegDistFrm = Nothing
         Airport_Ground_Power.My.MyProject.Forms.AGP = Nothing
         Airport_Ground_Power.My.MyProject.Forms.AGP.Show()
         Return Airport_Ground_Power.My.MyProject.Forms.AGP
