@@ -94,8 +94,7 @@ Public Class AGP
         SaveFileDialog1.FileName = ""
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             FileName = SaveFileDialog1.FileName
-            ReadFromGrids()
-            SaveFile()
+            SaveToolStripMenuItem_Click(sender, e)
         End If
     End Sub
 

@@ -34,11 +34,13 @@ Public Class ResultsTests
     <Fact>
     Public Sub ExcelExportWritesOneReportOfTheCurrentInputs()
         Dim Form = MainWindow.Fresh()
+        Dim Output = System.Console.Out
         Dim Console = New StringWriter()
         System.Console.SetOut(Console)
         Form.OpenResultsInExcelToolStripMenuItem.PerformClick()
         Form.NumberYearsTextBox.Text = "40"
         Form.OpenResultsInExcelToolStripMenuItem.PerformClick()
+        System.Console.SetOut(Output)
 
         Dim Written = File.ReadAllText("ResultsFile.csv")
         Assert.Equal(1, Count(Written, "Study Name = "))
