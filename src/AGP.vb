@@ -22,7 +22,7 @@ Public Class AGP
     ''' computes it.
     ''' </summary>
     Private Sub WeatherTextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ColdTextBox.TextChanged, NeutralTextBox.TextChanged, HotTextBox.TextChanged
-        TotalWeatherTextBox.Text = CSng(Val(ColdTextBox.Text)) + CSng(Val(NeutralTextBox.Text)) + CSng(Val(HotTextBox.Text))
+        TotalWeatherTextBox.Text = ReadNumber(ColdTextBox.Text) + ReadNumber(NeutralTextBox.Text) + ReadNumber(HotTextBox.Text)
     End Sub
 
     ''' <summary>

@@ -141,81 +141,95 @@ Module Initialize
 
         StudyTitle = AGP.StudyTextBox.Text
         Description = AGP.DescriptionTextBox.Text
-        NumYears = Val(AGP.NumberYearsTextBox.Text)
+        NumYears = ReadNumber(AGP.NumberYearsTextBox.Text)
 
-        ColdPercent = Val(AGP.ColdTextBox.Text)
-        NeutralPercent = Val(AGP.NeutralTextBox.Text)
-        HotPercent = Val(AGP.HotTextBox.Text)
-        JetFuelCost = Val(AGP.JetFuelCostTextBox.Text)
-        Op_Elec = Val(AGP.AvgElecCostTextBox.Text)
-        Op_NatGas = Val(AGP.AvgNatGasCostTextBox.Text)
+        ColdPercent = ReadNumber(AGP.ColdTextBox.Text)
+        NeutralPercent = ReadNumber(AGP.NeutralTextBox.Text)
+        HotPercent = ReadNumber(AGP.HotTextBox.Text)
+        JetFuelCost = ReadNumber(AGP.JetFuelCostTextBox.Text)
+        Op_Elec = ReadNumber(AGP.AvgElecCostTextBox.Text)
+        Op_NatGas = ReadNumber(AGP.AvgNatGasCostTextBox.Text)
 
-        Elec_CO2EF = Val(AGP.Electric_CO2EFTextBox.Text)
-        Elec_COEF = Val(AGP.Electric_COEFTextBox.Text)
-        Elec_VOCEF = Val(AGP.Electric_VOCEFTextBox.Text)
-        Elec_NOxEF = Val(AGP.Electric_NOxEFTextBox.Text)
-        NatGas_CO2EF = Val(AGP.NatGas_CO2EFTextBox.Text)
-        NatGas_COEF = Val(AGP.NatGas_COEFTextBox.Text)
-        NatGas_VOCEF = Val(AGP.NatGas_VOCEFTextBox.Text)
-        NatGas_NOxEF = Val(AGP.NatGas_NOxEFTextBox.Text)
+        Elec_CO2EF = ReadNumber(AGP.Electric_CO2EFTextBox.Text)
+        Elec_COEF = ReadNumber(AGP.Electric_COEFTextBox.Text)
+        Elec_VOCEF = ReadNumber(AGP.Electric_VOCEFTextBox.Text)
+        Elec_NOxEF = ReadNumber(AGP.Electric_NOxEFTextBox.Text)
+        NatGas_CO2EF = ReadNumber(AGP.NatGas_CO2EFTextBox.Text)
+        NatGas_COEF = ReadNumber(AGP.NatGas_COEFTextBox.Text)
+        NatGas_VOCEF = ReadNumber(AGP.NatGas_VOCEFTextBox.Text)
+        NatGas_NOxEF = ReadNumber(AGP.NatGas_NOxEFTextBox.Text)
 
         For i = 1 To 5
-            NumLTOs(i) = Val(AGP.LTOGatesGrid.Rows(i - 1).Cells(1).Value)
-            NumGates(i) = Val(AGP.LTOGatesGrid.Rows(i - 1).Cells(2).Value)
+            NumLTOs(i) = ReadNumber(AGP.LTOGatesGrid.Rows(i - 1).Cells(1).Value)
+            NumGates(i) = ReadNumber(AGP.LTOGatesGrid.Rows(i - 1).Cells(2).Value)
 
             ' The same cells as LoadOperationsIntoGrid: Gate In in cell 2, Gate Out in cell 4.
-            APUStart(i) = Val(AGP.OpGrid.Rows(i - 1).Cells(1).Value)
-            GateIn(i) = Val(AGP.OpGrid.Rows(i - 1).Cells(2).Value)
-            MainEngineStart(i) = Val(AGP.OpGrid.Rows(i - 1).Cells(3).Value)
-            GateOut(i) = Val(AGP.OpGrid.Rows(i - 1).Cells(4).Value)
+            APUStart(i) = ReadNumber(AGP.OpGrid.Rows(i - 1).Cells(1).Value)
+            GateIn(i) = ReadNumber(AGP.OpGrid.Rows(i - 1).Cells(2).Value)
+            MainEngineStart(i) = ReadNumber(AGP.OpGrid.Rows(i - 1).Cells(3).Value)
+            GateOut(i) = ReadNumber(AGP.OpGrid.Rows(i - 1).Cells(4).Value)
 
-            NL_FF(i) = Val(AGP.APUEFGrid.Rows(i - 1).Cells(1).Value)
-            NL_EICO2(i) = Val(AGP.APUEFGrid.Rows(i - 1).Cells(2).Value)
-            NL_EICO(i) = Val(AGP.APUEFGrid.Rows(i - 1).Cells(3).Value)
-            NL_EITHC(i) = Val(AGP.APUEFGrid.Rows(i - 1).Cells(4).Value)
-            NL_EINOx(i) = Val(AGP.APUEFGrid.Rows(i - 1).Cells(5).Value)
-            ECS_FF(i) = Val(AGP.APUEFGrid.Rows(i - 1).Cells(6).Value)
-            ECS_EICO2(i) = Val(AGP.APUEFGrid.Rows(i - 1).Cells(7).Value)
-            ECS_EICO(i) = Val(AGP.APUEFGrid.Rows(i - 1).Cells(8).Value)
-            ECS_EITHC(i) = Val(AGP.APUEFGrid.Rows(i - 1).Cells(9).Value)
-            ECS_EINOx(i) = Val(AGP.APUEFGrid.Rows(i - 1).Cells(10).Value)
-            MES_FF(i) = Val(AGP.APUEFGrid.Rows(i - 1).Cells(11).Value)
-            MES_EICO2(i) = Val(AGP.APUEFGrid.Rows(i - 1).Cells(12).Value)
-            MES_EICO(i) = Val(AGP.APUEFGrid.Rows(i - 1).Cells(13).Value)
-            MES_EITHC(i) = Val(AGP.APUEFGrid.Rows(i - 1).Cells(14).Value)
-            MES_EINOx(i) = Val(AGP.APUEFGrid.Rows(i - 1).Cells(15).Value)
+            NL_FF(i) = ReadNumber(AGP.APUEFGrid.Rows(i - 1).Cells(1).Value)
+            NL_EICO2(i) = ReadNumber(AGP.APUEFGrid.Rows(i - 1).Cells(2).Value)
+            NL_EICO(i) = ReadNumber(AGP.APUEFGrid.Rows(i - 1).Cells(3).Value)
+            NL_EITHC(i) = ReadNumber(AGP.APUEFGrid.Rows(i - 1).Cells(4).Value)
+            NL_EINOx(i) = ReadNumber(AGP.APUEFGrid.Rows(i - 1).Cells(5).Value)
+            ECS_FF(i) = ReadNumber(AGP.APUEFGrid.Rows(i - 1).Cells(6).Value)
+            ECS_EICO2(i) = ReadNumber(AGP.APUEFGrid.Rows(i - 1).Cells(7).Value)
+            ECS_EICO(i) = ReadNumber(AGP.APUEFGrid.Rows(i - 1).Cells(8).Value)
+            ECS_EITHC(i) = ReadNumber(AGP.APUEFGrid.Rows(i - 1).Cells(9).Value)
+            ECS_EINOx(i) = ReadNumber(AGP.APUEFGrid.Rows(i - 1).Cells(10).Value)
+            MES_FF(i) = ReadNumber(AGP.APUEFGrid.Rows(i - 1).Cells(11).Value)
+            MES_EICO2(i) = ReadNumber(AGP.APUEFGrid.Rows(i - 1).Cells(12).Value)
+            MES_EICO(i) = ReadNumber(AGP.APUEFGrid.Rows(i - 1).Cells(13).Value)
+            MES_EITHC(i) = ReadNumber(AGP.APUEFGrid.Rows(i - 1).Cells(14).Value)
+            MES_EINOx(i) = ReadNumber(AGP.APUEFGrid.Rows(i - 1).Cells(15).Value)
 
-            POU_GrndPower(i) = Val(AGP.POUPowerGrid.Rows(i - 1).Cells(1).Value)
-            POU_CoolingPower(i) = Val(AGP.POUPowerGrid.Rows(i - 1).Cells(2).Value)
-            POU_HeatingPower(i) = Val(AGP.POUPowerGrid.Rows(i - 1).Cells(3).Value)
+            POU_GrndPower(i) = ReadNumber(AGP.POUPowerGrid.Rows(i - 1).Cells(1).Value)
+            POU_CoolingPower(i) = ReadNumber(AGP.POUPowerGrid.Rows(i - 1).Cells(2).Value)
+            POU_HeatingPower(i) = ReadNumber(AGP.POUPowerGrid.Rows(i - 1).Cells(3).Value)
 
-            Central_GrndPower(i) = Val(AGP.CentralPowerGrid.Rows(i - 1).Cells(1).Value)
-            Central_CoolingPower(i) = Val(AGP.CentralPowerGrid.Rows(i - 1).Cells(2).Value)
-            Central_HeatingPower(i) = Val(AGP.CentralPowerGrid.Rows(i - 1).Cells(3).Value)
+            Central_GrndPower(i) = ReadNumber(AGP.CentralPowerGrid.Rows(i - 1).Cells(1).Value)
+            Central_CoolingPower(i) = ReadNumber(AGP.CentralPowerGrid.Rows(i - 1).Cells(2).Value)
+            Central_HeatingPower(i) = ReadNumber(AGP.CentralPowerGrid.Rows(i - 1).Cells(3).Value)
 
-            CentralBoiler_GrndPower(i) = Val(AGP.CentralBoilerPowerGrid.Rows(i - 1).Cells(1).Value)
-            CentralBoiler_CoolingPower(i) = Val(AGP.CentralBoilerPowerGrid.Rows(i - 1).Cells(2).Value)
-            CentralBoiler_HeatingPower(i) = Val(AGP.CentralBoilerPowerGrid.Rows(i - 1).Cells(3).Value)
-            CentralBoiler_BoilerHeatingPower(i) = Val(AGP.CentralBoilerPowerGrid.Rows(i - 1).Cells(4).Value)
+            CentralBoiler_GrndPower(i) = ReadNumber(AGP.CentralBoilerPowerGrid.Rows(i - 1).Cells(1).Value)
+            CentralBoiler_CoolingPower(i) = ReadNumber(AGP.CentralBoilerPowerGrid.Rows(i - 1).Cells(2).Value)
+            CentralBoiler_HeatingPower(i) = ReadNumber(AGP.CentralBoilerPowerGrid.Rows(i - 1).Cells(3).Value)
+            CentralBoiler_BoilerHeatingPower(i) = ReadNumber(AGP.CentralBoilerPowerGrid.Rows(i - 1).Cells(4).Value)
 
-            Cap_POUPower_Equip(i) = Val(AGP.CapPOUGrid.Rows(i - 1).Cells(1).Value)
-            Cap_POUPower_Level1(i) = Val(AGP.CapPOUGrid.Rows(i - 1).Cells(2).Value)
-            Cap_POUPower_Level2(i) = Val(AGP.CapPOUGrid.Rows(i - 1).Cells(3).Value)
-            Cap_POUPCA_Equip(i) = Val(AGP.CapPOUGrid.Rows(i - 1).Cells(4).Value)
-            Cap_POUPCA_Level1(i) = Val(AGP.CapPOUGrid.Rows(i - 1).Cells(5).Value)
-            Cap_POUPCA_Level2(i) = Val(AGP.CapPOUGrid.Rows(i - 1).Cells(6).Value)
+            Cap_POUPower_Equip(i) = ReadNumber(AGP.CapPOUGrid.Rows(i - 1).Cells(1).Value)
+            Cap_POUPower_Level1(i) = ReadNumber(AGP.CapPOUGrid.Rows(i - 1).Cells(2).Value)
+            Cap_POUPower_Level2(i) = ReadNumber(AGP.CapPOUGrid.Rows(i - 1).Cells(3).Value)
+            Cap_POUPCA_Equip(i) = ReadNumber(AGP.CapPOUGrid.Rows(i - 1).Cells(4).Value)
+            Cap_POUPCA_Level1(i) = ReadNumber(AGP.CapPOUGrid.Rows(i - 1).Cells(5).Value)
+            Cap_POUPCA_Level2(i) = ReadNumber(AGP.CapPOUGrid.Rows(i - 1).Cells(6).Value)
 
-            Cap_CentralPower_Equip(i) = Val(AGP.CapCentralGrid.Rows(i - 1).Cells(1).Value)
-            Cap_CentralPCA_Equip(i) = Val(AGP.CapCentralGrid.Rows(i - 1).Cells(2).Value)
+            Cap_CentralPower_Equip(i) = ReadNumber(AGP.CapCentralGrid.Rows(i - 1).Cells(1).Value)
+            Cap_CentralPCA_Equip(i) = ReadNumber(AGP.CapCentralGrid.Rows(i - 1).Cells(2).Value)
         Next i
 
         For i = 1 To 12
             Maint_NumGates(i) = AGP.MaintGrid.Rows(i - 1).Cells(0).Value
-            Maint_POU(i) = Val(AGP.MaintGrid.Rows(i - 1).Cells(1).Value)
-            Maint_Central(i) = Val(AGP.MaintGrid.Rows(i - 1).Cells(2).Value)
+            Maint_POU(i) = ReadNumber(AGP.MaintGrid.Rows(i - 1).Cells(1).Value)
+            Maint_Central(i) = ReadNumber(AGP.MaintGrid.Rows(i - 1).Cells(2).Value)
         Next i
 
     End Sub
+
+    ''' <summary>
+    ''' Reads a box or cell as the loads show it and a user types it, in the current culture, so
+    ''' that "0,1" is read as 0.1 where a comma is the decimal separator. Empty or unreadable text
+    ''' gives 0, as Val gives; a value still held as a number is taken as it is.
+    ''' </summary>
+    Public Function ReadNumber(ByVal Value As Object) As Single
+        Dim Number As Single
+        If TypeOf Value Is String Then
+            Single.TryParse(Value, Number)
+            Return Number
+        End If
+        Return Val(Value)
+    End Function
 
     ''' <summary>
     ''' Layout: one header line, then title, description and number of years, each as label,value.

@@ -193,93 +193,94 @@ Module OpenSave
         TempString1 = ldf.ReadLine()
         For counter = 1 To 5
             StringArray = (ldf.ReadLine().Split(","))
-            ' From here on, fields are converted with CSng rather than Val, so an empty field
+            ' From here on, fields are parsed in the invariant culture, the period form that Str
+            ' writes whatever the regional settings, rather than with Val, so an empty field
             ' raises an exception instead of giving 0.
-            APUStart(counter) = CSng(StringArray(1))
-            GateOut(counter) = CSng(StringArray(2))
-            MainEngineStart(counter) = CSng(StringArray(3))
-            GateIn(counter) = CSng(StringArray(4))
+            APUStart(counter) = Single.Parse(StringArray(1), Globalization.CultureInfo.InvariantCulture)
+            GateOut(counter) = Single.Parse(StringArray(2), Globalization.CultureInfo.InvariantCulture)
+            MainEngineStart(counter) = Single.Parse(StringArray(3), Globalization.CultureInfo.InvariantCulture)
+            GateIn(counter) = Single.Parse(StringArray(4), Globalization.CultureInfo.InvariantCulture)
         Next counter
 
         TempString1 = ldf.ReadLine()
         TempString1 = ldf.ReadLine()
         For counter = 1 To 5
             StringArray = (ldf.ReadLine().Split(","))
-            NL_FF(counter) = CSng(StringArray(1))
-            NL_EICO2(counter) = CSng(StringArray(2))
-            NL_EICO(counter) = CSng(StringArray(3))
-            NL_EITHC(counter) = CSng(StringArray(4))
-            NL_EINOx(counter) = CSng(StringArray(5))
-            ECS_FF(counter) = CSng(StringArray(6))
-            ECS_EICO2(counter) = CSng(StringArray(7))
-            ECS_EICO(counter) = CSng(StringArray(8))
-            ECS_EITHC(counter) = CSng(StringArray(9))
-            ECS_EINOx(counter) = CSng(StringArray(10))
-            MES_FF(counter) = CSng(StringArray(11))
-            MES_EICO2(counter) = CSng(StringArray(12))
-            MES_EICO(counter) = CSng(StringArray(13))
-            MES_EITHC(counter) = CSng(StringArray(14))
-            MES_EINOx(counter) = CSng(StringArray(15))
+            NL_FF(counter) = Single.Parse(StringArray(1), Globalization.CultureInfo.InvariantCulture)
+            NL_EICO2(counter) = Single.Parse(StringArray(2), Globalization.CultureInfo.InvariantCulture)
+            NL_EICO(counter) = Single.Parse(StringArray(3), Globalization.CultureInfo.InvariantCulture)
+            NL_EITHC(counter) = Single.Parse(StringArray(4), Globalization.CultureInfo.InvariantCulture)
+            NL_EINOx(counter) = Single.Parse(StringArray(5), Globalization.CultureInfo.InvariantCulture)
+            ECS_FF(counter) = Single.Parse(StringArray(6), Globalization.CultureInfo.InvariantCulture)
+            ECS_EICO2(counter) = Single.Parse(StringArray(7), Globalization.CultureInfo.InvariantCulture)
+            ECS_EICO(counter) = Single.Parse(StringArray(8), Globalization.CultureInfo.InvariantCulture)
+            ECS_EITHC(counter) = Single.Parse(StringArray(9), Globalization.CultureInfo.InvariantCulture)
+            ECS_EINOx(counter) = Single.Parse(StringArray(10), Globalization.CultureInfo.InvariantCulture)
+            MES_FF(counter) = Single.Parse(StringArray(11), Globalization.CultureInfo.InvariantCulture)
+            MES_EICO2(counter) = Single.Parse(StringArray(12), Globalization.CultureInfo.InvariantCulture)
+            MES_EICO(counter) = Single.Parse(StringArray(13), Globalization.CultureInfo.InvariantCulture)
+            MES_EITHC(counter) = Single.Parse(StringArray(14), Globalization.CultureInfo.InvariantCulture)
+            MES_EINOx(counter) = Single.Parse(StringArray(15), Globalization.CultureInfo.InvariantCulture)
         Next counter
 
         TempString1 = ldf.ReadLine()
         TempString1 = ldf.ReadLine()
         StringArray = (ldf.ReadLine().Split(","))
-        NatGas_CO2EF = CSng(StringArray(0))
-        NatGas_COEF = CSng(StringArray(1))
-        NatGas_VOCEF = CSng(StringArray(2))
-        NatGas_NOxEF = CSng(StringArray(3))
+        NatGas_CO2EF = Single.Parse(StringArray(0), Globalization.CultureInfo.InvariantCulture)
+        NatGas_COEF = Single.Parse(StringArray(1), Globalization.CultureInfo.InvariantCulture)
+        NatGas_VOCEF = Single.Parse(StringArray(2), Globalization.CultureInfo.InvariantCulture)
+        NatGas_NOxEF = Single.Parse(StringArray(3), Globalization.CultureInfo.InvariantCulture)
         StringArray = (ldf.ReadLine().Split(","))
-        Elec_CO2EF = CSng(StringArray(0))
-        Elec_COEF = CSng(StringArray(1))
-        Elec_VOCEF = CSng(StringArray(2))
-        Elec_NOxEF = CSng(StringArray(3))
+        Elec_CO2EF = Single.Parse(StringArray(0), Globalization.CultureInfo.InvariantCulture)
+        Elec_COEF = Single.Parse(StringArray(1), Globalization.CultureInfo.InvariantCulture)
+        Elec_VOCEF = Single.Parse(StringArray(2), Globalization.CultureInfo.InvariantCulture)
+        Elec_NOxEF = Single.Parse(StringArray(3), Globalization.CultureInfo.InvariantCulture)
 
         TempString1 = ldf.ReadLine()
         TempString1 = ldf.ReadLine()
         For counter = 1 To 5
             StringArray = (ldf.ReadLine().Split(","))
-            POU_GrndPower(counter) = CSng(StringArray(1))
-            POU_CoolingPower(counter) = CSng(StringArray(2))
-            POU_HeatingPower(counter) = CSng(StringArray(3))
+            POU_GrndPower(counter) = Single.Parse(StringArray(1), Globalization.CultureInfo.InvariantCulture)
+            POU_CoolingPower(counter) = Single.Parse(StringArray(2), Globalization.CultureInfo.InvariantCulture)
+            POU_HeatingPower(counter) = Single.Parse(StringArray(3), Globalization.CultureInfo.InvariantCulture)
         Next counter
 
         TempString1 = ldf.ReadLine()
         TempString1 = ldf.ReadLine()
         For counter = 1 To 5
             StringArray = (ldf.ReadLine().Split(","))
-            Central_GrndPower(counter) = CSng(StringArray(1))
-            Central_CoolingPower(counter) = CSng(StringArray(2))
-            Central_HeatingPower(counter) = CSng(StringArray(3))
+            Central_GrndPower(counter) = Single.Parse(StringArray(1), Globalization.CultureInfo.InvariantCulture)
+            Central_CoolingPower(counter) = Single.Parse(StringArray(2), Globalization.CultureInfo.InvariantCulture)
+            Central_HeatingPower(counter) = Single.Parse(StringArray(3), Globalization.CultureInfo.InvariantCulture)
         Next counter
 
         TempString1 = ldf.ReadLine()
         TempString1 = ldf.ReadLine()
         For counter = 1 To 5
             StringArray = (ldf.ReadLine().Split(","))
-            CentralBoiler_GrndPower(counter) = CSng(StringArray(1))
-            CentralBoiler_CoolingPower(counter) = CSng(StringArray(2))
-            CentralBoiler_HeatingPower(counter) = CSng(StringArray(3))
-            CentralBoiler_BoilerHeatingPower(counter) = CSng(StringArray(4))
+            CentralBoiler_GrndPower(counter) = Single.Parse(StringArray(1), Globalization.CultureInfo.InvariantCulture)
+            CentralBoiler_CoolingPower(counter) = Single.Parse(StringArray(2), Globalization.CultureInfo.InvariantCulture)
+            CentralBoiler_HeatingPower(counter) = Single.Parse(StringArray(3), Globalization.CultureInfo.InvariantCulture)
+            CentralBoiler_BoilerHeatingPower(counter) = Single.Parse(StringArray(4), Globalization.CultureInfo.InvariantCulture)
         Next counter
 
         TempString1 = ldf.ReadLine()
         TempString1 = ldf.ReadLine()
         For counter = 1 To 5
             StringArray = (ldf.ReadLine().Split(","))
-            Cap_POUPower_Equip(counter) = CSng(StringArray(1))
-            Cap_POUPower_Level1(counter) = CSng(StringArray(2))
-            Cap_POUPower_Level2(counter) = CSng(StringArray(3))
-            Cap_POUPCA_Equip(counter) = CSng(StringArray(4))
-            Cap_POUPCA_Level1(counter) = CSng(StringArray(5))
-            Cap_POUPCA_Level2(counter) = CSng(StringArray(6))
+            Cap_POUPower_Equip(counter) = Single.Parse(StringArray(1), Globalization.CultureInfo.InvariantCulture)
+            Cap_POUPower_Level1(counter) = Single.Parse(StringArray(2), Globalization.CultureInfo.InvariantCulture)
+            Cap_POUPower_Level2(counter) = Single.Parse(StringArray(3), Globalization.CultureInfo.InvariantCulture)
+            Cap_POUPCA_Equip(counter) = Single.Parse(StringArray(4), Globalization.CultureInfo.InvariantCulture)
+            Cap_POUPCA_Level1(counter) = Single.Parse(StringArray(5), Globalization.CultureInfo.InvariantCulture)
+            Cap_POUPCA_Level2(counter) = Single.Parse(StringArray(6), Globalization.CultureInfo.InvariantCulture)
         Next counter
         ' Reads the central-system capital rows that follow the POU rows directly, with no header
         ' to skip.
         For counter = 1 To 5
             StringArray = (ldf.ReadLine().Split(","))
-            Cap_CentralPower_Equip(counter) = CSng(StringArray(1))
-            Cap_CentralPCA_Equip(counter) = CSng(StringArray(2))
+            Cap_CentralPower_Equip(counter) = Single.Parse(StringArray(1), Globalization.CultureInfo.InvariantCulture)
+            Cap_CentralPCA_Equip(counter) = Single.Parse(StringArray(2), Globalization.CultureInfo.InvariantCulture)
         Next counter
 
         TempString1 = ldf.ReadLine()

@@ -69,4 +69,34 @@ Public Class StudyFileTests
         Form.CapPOUGrid.Rows(0).Cells(3).Value = "1"
         Assert.False(FileSaved)
     End Sub
+
+    ''' <summary>
+    ''' The report's fields as numbers, since Str may write 0.5 as ".5" or as "0.5".
+    ''' </summary>
+    Private Shared Function Values(ByVal Text As String) As Double()
+        Return Array.ConvertAll(Text.Split({vbCrLf, ","}, StringSplitOptions.None), Function(Field) Val(Field))
+    End Function
+
+    <Fact>
+    Public Sub StudyOpensAndCalculatesAlikeUnderACommaDecimalCulture()
+        Dim Form = MainWindow.Fresh()
+        FileName = Path.Combine(CurDir(), "culture-study.txt")
+        Form.SaveToolStripMenuItem.PerformClick()
+        Form.CalculateToolStripMenuItem.PerformClick()
+        Dim Expected = Report.TB1.Text
+        Report.CloseButton.PerformClick()
+
+        Dim Culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            ' The file holds "0.095"; the boxes then show "0,1" for the electricity cost.
+            Form.OpenStudy()
+            Assert.Equal(0.095F, Form.APUEFGrid.Rows(1).Cells(11).Value)
+            Form.CalculateToolStripMenuItem.PerformClick()
+            Assert.Equal(Values(Expected), Values(Report.TB1.Text))
+            Report.CloseButton.PerformClick()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Culture
+        End Try
+    End Sub
 End Class
