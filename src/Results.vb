@@ -212,8 +212,12 @@ Module Results
         ' adding to it.
         Dim StudyName As System.IO.StreamWriter = New System.IO.StreamWriter(CurDir() & "\ResultsFile.csv")
         Dim MyFont As New Font("Courier New", 10, FontStyle.Regular)
-        StudyName.WriteLine(RText, MyFont)
-        StudyName.Close()
+        ' RText goes out as plain text: a brace in the study title is no format item.
+        Try
+            StudyName.WriteLine(RText)
+        Finally
+            StudyName.Close()
+        End Try
     End Sub
     Public Sub OpenExcel()
         Dim ResultsWB As Microsoft.Office.Interop.Excel.Workbook

@@ -39,12 +39,14 @@ Public Class ResultsTests
         System.Console.SetOut(Console)
         Form.OpenResultsInExcelToolStripMenuItem.PerformClick()
         Form.NumberYearsTextBox.Text = "40"
+        Form.StudyTextBox.Text = "Terminal {B}"
         Form.OpenResultsInExcelToolStripMenuItem.PerformClick()
         System.Console.SetOut(Output)
 
         Dim Written = File.ReadAllText("ResultsFile.csv")
         Assert.Equal(1, Count(Written, "Study Name = "))
         Assert.Contains("Number of Years = 40", Written)
+        Assert.Contains("Study Name = Terminal {B}", Written)
         Assert.Contains("ResultsFile.csv", Console.ToString())
 
         ' The report window then shows one report too, not one added to the export's.
