@@ -271,8 +271,8 @@ Public Class ViewResults
 
         'This Procedure Saves the Results File.
 
-        ' Any error from here on, in WriteResults too, jumps to Ender with no message and nothing
-        ' written.
+        ' Any error from here on, in WriteResults too, jumps to Ender, which tells the user that the
+        ' results were not saved.
         On Error GoTo Ender
 
         ' Cleared so that cancelling the dialog leaves an empty name instead of the previous
@@ -283,12 +283,14 @@ Public Class ViewResults
         SaveFileDialog1.InitialDirectory = CurDir()
         SaveFileDialog1.Filter = "Comma Delimited Files (*.csv)|*.csv|All Files (*.*)|*.*"
         ' The dialog result is not checked. On cancel the empty FileName makes the StreamWriter
-        ' constructor throw, and the error handler skips the write.
+        ' constructor throw, and the error handler skips the write with no message.
         SaveFileDialog1.ShowDialog()
         ' The chosen path stays in the dialog: the global FileName is the study's own.
         WriteResults(SaveFileDialog1.FileName)
+        Exit Sub
 
 Ender:
+        If SaveFileDialog1.FileName <> "" Then MsgBox("The results were not saved." & vbCrLf & Err.Description, MsgBoxStyle.Exclamation)
     End Sub
 
     ''' <summary>
@@ -304,8 +306,11 @@ Ender:
         monfont = New Font("Courier New", 10, FontStyle.Regular)
         ' RText already ends with a line break, so WriteLine adds one more empty line at the end
         ' of the file.
-        S.WriteLine(RText)
-        S.Close()
+        Try
+            S.WriteLine(RText)
+        Finally
+            S.Close()
+        End Try
     End Sub
 
     ''' <summary>
