@@ -243,15 +243,18 @@ Module Initialize
         Dim TempArray() As String
 
         sr = New IO.StreamReader(CurDir() & "\StudyData.txt")
-        TempString1 = sr.ReadLine
-        TempArray = sr.ReadLine.Split(",")
-        TempString1 = TempArray(0)
-        StudyTitle = TempArray(1)
-        TempArray = sr.ReadLine.Split(",")
-        Description = TempArray(1)
-        TempArray = sr.ReadLine.Split(",")
-        NumYears = Val(TempArray(1))
-        sr.Close()
+        Try
+            TempString1 = sr.ReadLine
+            TempArray = sr.ReadLine.Split(",")
+            TempString1 = TempArray(0)
+            StudyTitle = TempArray(1)
+            TempArray = sr.ReadLine.Split(",")
+            Description = TempArray(1)
+            TempArray = sr.ReadLine.Split(",")
+            NumYears = Val(TempArray(1))
+        Finally
+            sr.Close()
+        End Try
 
     End Sub
 
@@ -268,31 +271,34 @@ Module Initialize
         Dim i As Integer
 
         sr = New IO.StreamReader(CurDir() & "\AirportSpecificInput.txt")
-        TempString1 = sr.ReadLine
-        TempArray = sr.ReadLine.Split(",")
-        ColdPercent = Val(TempArray(0))
-        NeutralPercent = Val(TempArray(1))
-        HotPercent = Val(TempArray(2))
+        Try
+            TempString1 = sr.ReadLine
+            TempArray = sr.ReadLine.Split(",")
+            ColdPercent = Val(TempArray(0))
+            NeutralPercent = Val(TempArray(1))
+            HotPercent = Val(TempArray(2))
 
-        TempString1 = sr.ReadLine
-        TempArray = sr.ReadLine.Split(",")
-        TempString1 = TempArray(0)
-        JetFuelCost = Val(TempArray(1))
-        TempArray = sr.ReadLine.Split(",")
-        TempString1 = TempArray(0)
-        Op_Elec = Val(TempArray(1))
-        TempArray = sr.ReadLine.Split(",")
-        TempString1 = TempArray(0)
-        Op_NatGas = Val(TempArray(1))
-
-        For i = 1 To 5
+            TempString1 = sr.ReadLine
             TempArray = sr.ReadLine.Split(",")
             TempString1 = TempArray(0)
-            NumLTOs(i) = Val(TempArray(1))
-            NumGates(i) = Val(TempArray(2))
-        Next i
+            JetFuelCost = Val(TempArray(1))
+            TempArray = sr.ReadLine.Split(",")
+            TempString1 = TempArray(0)
+            Op_Elec = Val(TempArray(1))
+            TempArray = sr.ReadLine.Split(",")
+            TempString1 = TempArray(0)
+            Op_NatGas = Val(TempArray(1))
 
-        sr.Close()
+            For i = 1 To 5
+                TempArray = sr.ReadLine.Split(",")
+                TempString1 = TempArray(0)
+                NumLTOs(i) = Val(TempArray(1))
+                NumGates(i) = Val(TempArray(2))
+            Next i
+
+        Finally
+            sr.Close()
+        End Try
 
     End Sub
 
@@ -308,16 +314,19 @@ Module Initialize
         Dim i As Integer
 
         sr = New IO.StreamReader(CurDir() & "\Operations.txt")
-        TempString1 = sr.ReadLine
-        For i = 1 To 5
-            TempArray = sr.ReadLine.Split(",")
-            TempString1 = TempArray(0)
-            APUStart(i) = Val(TempArray(1))
-            GateOut(i) = Val(TempArray(2))
-            MainEngineStart(i) = Val(TempArray(3))
-            GateIn(i) = Val(TempArray(4))
-        Next i
-        sr.Close()
+        Try
+            TempString1 = sr.ReadLine
+            For i = 1 To 5
+                TempArray = sr.ReadLine.Split(",")
+                TempString1 = TempArray(0)
+                APUStart(i) = Val(TempArray(1))
+                GateOut(i) = Val(TempArray(2))
+                MainEngineStart(i) = Val(TempArray(3))
+                GateIn(i) = Val(TempArray(4))
+            Next i
+        Finally
+            sr.Close()
+        End Try
 
     End Sub
 
@@ -329,29 +338,32 @@ Module Initialize
         Dim i As Integer
 
         sr = New IO.StreamReader(CurDir() & "\APUEF.txt")
-        TempString1 = sr.ReadLine
-        ' Sixteen fields per row: the label, then FF, EICO2, EICO, EITHC and EINOx for each of NL,
-        ' ECS and MES, in that order.
-        For i = 1 To 5
-            TempArray = sr.ReadLine.Split(",")
-            TempString1 = TempArray(0)
-            NL_FF(i) = Val(TempArray(1))
-            NL_EICO2(i) = Val(TempArray(2))
-            NL_EICO(i) = Val(TempArray(3))
-            NL_EITHC(i) = Val(TempArray(4))
-            NL_EINOx(i) = Val(TempArray(5))
-            ECS_FF(i) = Val(TempArray(6))
-            ECS_EICO2(i) = Val(TempArray(7))
-            ECS_EICO(i) = Val(TempArray(8))
-            ECS_EITHC(i) = Val(TempArray(9))
-            ECS_EINOx(i) = Val(TempArray(10))
-            MES_FF(i) = Val(TempArray(11))
-            MES_EICO2(i) = Val(TempArray(12))
-            MES_EICO(i) = Val(TempArray(13))
-            MES_EITHC(i) = Val(TempArray(14))
-            MES_EINOx(i) = Val(TempArray(15))
-        Next i
-        sr.Close()
+        Try
+            TempString1 = sr.ReadLine
+            ' Sixteen fields per row: the label, then FF, EICO2, EICO, EITHC and EINOx for each of NL,
+            ' ECS and MES, in that order.
+            For i = 1 To 5
+                TempArray = sr.ReadLine.Split(",")
+                TempString1 = TempArray(0)
+                NL_FF(i) = Val(TempArray(1))
+                NL_EICO2(i) = Val(TempArray(2))
+                NL_EICO(i) = Val(TempArray(3))
+                NL_EITHC(i) = Val(TempArray(4))
+                NL_EINOx(i) = Val(TempArray(5))
+                ECS_FF(i) = Val(TempArray(6))
+                ECS_EICO2(i) = Val(TempArray(7))
+                ECS_EICO(i) = Val(TempArray(8))
+                ECS_EITHC(i) = Val(TempArray(9))
+                ECS_EINOx(i) = Val(TempArray(10))
+                MES_FF(i) = Val(TempArray(11))
+                MES_EICO2(i) = Val(TempArray(12))
+                MES_EICO(i) = Val(TempArray(13))
+                MES_EITHC(i) = Val(TempArray(14))
+                MES_EINOx(i) = Val(TempArray(15))
+            Next i
+        Finally
+            sr.Close()
+        End Try
 
     End Sub
 
@@ -367,24 +379,27 @@ Module Initialize
         Dim TempString2 As String
 
         sr = New IO.StreamReader(CurDir() & "\AltSysEF.txt")
-        TempString1 = sr.ReadLine
-        TempString2 = sr.ReadLine
-        NatGas_CO2EF = Val(TempString2)
-        TempString2 = sr.ReadLine
-        NatGas_COEF = Val(TempString2)
-        TempString2 = sr.ReadLine
-        NatGas_VOCEF = Val(TempString2)
-        TempString2 = sr.ReadLine
-        NatGas_NOxEF = Val(TempString2)
-        TempString2 = sr.ReadLine
-        Elec_CO2EF = Val(TempString2)
-        TempString2 = sr.ReadLine
-        Elec_COEF = Val(TempString2)
-        TempString2 = sr.ReadLine
-        Elec_VOCEF = Val(TempString2)
-        TempString2 = sr.ReadLine
-        Elec_NOxEF = Val(TempString2)
-        sr.Close()
+        Try
+            TempString1 = sr.ReadLine
+            TempString2 = sr.ReadLine
+            NatGas_CO2EF = Val(TempString2)
+            TempString2 = sr.ReadLine
+            NatGas_COEF = Val(TempString2)
+            TempString2 = sr.ReadLine
+            NatGas_VOCEF = Val(TempString2)
+            TempString2 = sr.ReadLine
+            NatGas_NOxEF = Val(TempString2)
+            TempString2 = sr.ReadLine
+            Elec_CO2EF = Val(TempString2)
+            TempString2 = sr.ReadLine
+            Elec_COEF = Val(TempString2)
+            TempString2 = sr.ReadLine
+            Elec_VOCEF = Val(TempString2)
+            TempString2 = sr.ReadLine
+            Elec_NOxEF = Val(TempString2)
+        Finally
+            sr.Close()
+        End Try
 
     End Sub
 
@@ -396,15 +411,18 @@ Module Initialize
         Dim i As Integer
 
         sr = New IO.StreamReader(CurDir() & "\POUPower.txt")
-        TempString1 = sr.ReadLine
-        For i = 1 To 5
-            TempArray = sr.ReadLine.Split(",")
-            TempString1 = TempArray(0)
-            POU_GrndPower(i) = Val(TempArray(1))
-            POU_CoolingPower(i) = Val(TempArray(2))
-            POU_HeatingPower(i) = Val(TempArray(3))
-        Next i
-        sr.Close()
+        Try
+            TempString1 = sr.ReadLine
+            For i = 1 To 5
+                TempArray = sr.ReadLine.Split(",")
+                TempString1 = TempArray(0)
+                POU_GrndPower(i) = Val(TempArray(1))
+                POU_CoolingPower(i) = Val(TempArray(2))
+                POU_HeatingPower(i) = Val(TempArray(3))
+            Next i
+        Finally
+            sr.Close()
+        End Try
 
     End Sub
 
@@ -416,15 +434,18 @@ Module Initialize
         Dim i As Integer
 
         sr = New IO.StreamReader(CurDir() & "\CentralPower.txt")
-        TempString1 = sr.ReadLine
-        For i = 1 To 5
-            TempArray = sr.ReadLine.Split(",")
-            TempString1 = TempArray(0)
-            Central_GrndPower(i) = Val(TempArray(1))
-            Central_CoolingPower(i) = Val(TempArray(2))
-            Central_HeatingPower(i) = Val(TempArray(3))
-        Next i
-        sr.Close()
+        Try
+            TempString1 = sr.ReadLine
+            For i = 1 To 5
+                TempArray = sr.ReadLine.Split(",")
+                TempString1 = TempArray(0)
+                Central_GrndPower(i) = Val(TempArray(1))
+                Central_CoolingPower(i) = Val(TempArray(2))
+                Central_HeatingPower(i) = Val(TempArray(3))
+            Next i
+        Finally
+            sr.Close()
+        End Try
 
     End Sub
 
@@ -439,16 +460,19 @@ Module Initialize
         Dim i As Integer
 
         sr = New IO.StreamReader(CurDir() & "\CentralBoilerPower.txt")
-        TempString1 = sr.ReadLine
-        For i = 1 To 5
-            TempArray = sr.ReadLine.Split(",")
-            TempString1 = TempArray(0)
-            CentralBoiler_GrndPower(i) = Val(TempArray(1))
-            CentralBoiler_CoolingPower(i) = Val(TempArray(2))
-            CentralBoiler_HeatingPower(i) = Val(TempArray(3))
-            CentralBoiler_BoilerHeatingPower(i) = Val(TempArray(4))
-        Next i
-        sr.Close()
+        Try
+            TempString1 = sr.ReadLine
+            For i = 1 To 5
+                TempArray = sr.ReadLine.Split(",")
+                TempString1 = TempArray(0)
+                CentralBoiler_GrndPower(i) = Val(TempArray(1))
+                CentralBoiler_CoolingPower(i) = Val(TempArray(2))
+                CentralBoiler_HeatingPower(i) = Val(TempArray(3))
+                CentralBoiler_BoilerHeatingPower(i) = Val(TempArray(4))
+            Next i
+        Finally
+            sr.Close()
+        End Try
 
     End Sub
 
@@ -464,18 +488,21 @@ Module Initialize
         Dim i As Integer
 
         sr = New IO.StreamReader(CurDir() & "\CapPOU.txt")
-        TempString1 = sr.ReadLine
-        For i = 1 To 5
-            TempArray = sr.ReadLine.Split(",")
-            TempString1 = TempArray(0)
-            Cap_POUPower_Equip(i) = Val(TempArray(1))
-            Cap_POUPower_Level1(i) = Val(TempArray(2))
-            Cap_POUPower_Level2(i) = Val(TempArray(3))
-            Cap_POUPCA_Equip(i) = Val(TempArray(4))
-            Cap_POUPCA_Level1(i) = Val(TempArray(5))
-            Cap_POUPCA_Level2(i) = Val(TempArray(6))
-        Next i
-        sr.Close()
+        Try
+            TempString1 = sr.ReadLine
+            For i = 1 To 5
+                TempArray = sr.ReadLine.Split(",")
+                TempString1 = TempArray(0)
+                Cap_POUPower_Equip(i) = Val(TempArray(1))
+                Cap_POUPower_Level1(i) = Val(TempArray(2))
+                Cap_POUPower_Level2(i) = Val(TempArray(3))
+                Cap_POUPCA_Equip(i) = Val(TempArray(4))
+                Cap_POUPCA_Level1(i) = Val(TempArray(5))
+                Cap_POUPCA_Level2(i) = Val(TempArray(6))
+            Next i
+        Finally
+            sr.Close()
+        End Try
 
     End Sub
 
@@ -487,14 +514,17 @@ Module Initialize
         Dim i As Integer
 
         sr = New IO.StreamReader(CurDir() & "\CapCentral.txt")
-        TempString1 = sr.ReadLine
-        For i = 1 To 5
-            TempArray = sr.ReadLine.Split(",")
-            TempString1 = TempArray(0)
-            Cap_CentralPower_Equip(i) = Val(TempArray(1))
-            Cap_CentralPCA_Equip(i) = Val(TempArray(2))
-        Next i
-        sr.Close()
+        Try
+            TempString1 = sr.ReadLine
+            For i = 1 To 5
+                TempArray = sr.ReadLine.Split(",")
+                TempString1 = TempArray(0)
+                Cap_CentralPower_Equip(i) = Val(TempArray(1))
+                Cap_CentralPCA_Equip(i) = Val(TempArray(2))
+            Next i
+        Finally
+            sr.Close()
+        End Try
 
     End Sub
 
@@ -509,17 +539,20 @@ Module Initialize
         Dim i As Integer
 
         sr = New IO.StreamReader(CurDir() & "\MaintCost.txt")
-        TempString1 = sr.ReadLine
-        For i = 1 To 12
-            TempArray = sr.ReadLine.Split(",")
-            ' Overwrites the gate-count labels set in InitValues, so the first field of each
-            ' MaintCost.txt row is what the grid shows; it stays text because a bucket such as
-            ' ">100" is not a number.
-            Maint_NumGates(i) = TempArray(0)
-            Maint_POU(i) = Val(TempArray(1))
-            Maint_Central(i) = Val(TempArray(2))
-        Next i
-        sr.Close()
+        Try
+            TempString1 = sr.ReadLine
+            For i = 1 To 12
+                TempArray = sr.ReadLine.Split(",")
+                ' Overwrites the gate-count labels set in InitValues, so the first field of each
+                ' MaintCost.txt row is what the grid shows; it stays text because a bucket such as
+                ' ">100" is not a number.
+                Maint_NumGates(i) = TempArray(0)
+                Maint_POU(i) = Val(TempArray(1))
+                Maint_Central(i) = Val(TempArray(2))
+            Next i
+        Finally
+            sr.Close()
+        End Try
 
     End Sub
 
