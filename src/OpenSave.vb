@@ -163,38 +163,38 @@ Module OpenSave
                 TempString1 = ldf.ReadLine()
                 If TempString1 <> "***End Description***" Then
                     ' Rejoins the lines with CR LF, the separator that ReadLine strips.
-                    Description = Description & Chr(13) & Chr(10) & TempString1
+                    Description = Description & vbCrLf & TempString1
                 Else
                     p = 1
                 End If
             End While
             TempString1 = ldf.ReadLine()
-            NumYears = CInt(Val(TempString1))
+            NumYears = Val(TempString1)
             ' Discards the blank line and the "AIRPORT SPECIFIC INPUT" header.
             TempString1 = ldf.ReadLine()
             TempString1 = ldf.ReadLine()
-            StringArray = (ldf.ReadLine().Split(","))
+            StringArray = ldf.ReadLine().Split(",")
             ' Val returns 0 for an empty or non-numeric field and reads only a period as the decimal
             ' separator, which matches what Str writes.
-            ColdPercent = CSng(Val(StringArray(0)))
-            NeutralPercent = CSng(Val(StringArray(1)))
-            HotPercent = CSng(Val(StringArray(2)))
-            StringArray = (ldf.ReadLine().Split(","))
-            JetFuelCost = CSng(Val(StringArray(0)))
-            Op_Elec = CSng(Val(StringArray(1)))
-            Op_NatGas = CSng(Val(StringArray(2)))
+            ColdPercent = Val(StringArray(0))
+            NeutralPercent = Val(StringArray(1))
+            HotPercent = Val(StringArray(2))
+            StringArray = ldf.ReadLine().Split(",")
+            JetFuelCost = Val(StringArray(0))
+            Op_Elec = Val(StringArray(1))
+            Op_NatGas = Val(StringArray(2))
 
             For counter = 1 To 5
-                StringArray = (ldf.ReadLine().Split(","))
+                StringArray = ldf.ReadLine().Split(",")
                 ' The category label in StringArray(0) is skipped; AcftCat keeps its current values.
-                NumLTOs(counter) = CSng(Val(StringArray(1)))
-                NumGates(counter) = CSng(Val(StringArray(2)))
+                NumLTOs(counter) = Val(StringArray(1))
+                NumGates(counter) = Val(StringArray(2))
             Next counter
 
             TempString1 = ldf.ReadLine()
             TempString1 = ldf.ReadLine()
             For counter = 1 To 5
-                StringArray = (ldf.ReadLine().Split(","))
+                StringArray = ldf.ReadLine().Split(",")
                 ' From here on, fields are parsed in the invariant culture, the period form that Str
                 ' writes whatever the regional settings, rather than with Val, so an empty field
                 ' raises an exception instead of giving 0.
@@ -207,7 +207,7 @@ Module OpenSave
             TempString1 = ldf.ReadLine()
             TempString1 = ldf.ReadLine()
             For counter = 1 To 5
-                StringArray = (ldf.ReadLine().Split(","))
+                StringArray = ldf.ReadLine().Split(",")
                 NL_FF(counter) = Single.Parse(StringArray(1), Globalization.CultureInfo.InvariantCulture)
                 NL_EICO2(counter) = Single.Parse(StringArray(2), Globalization.CultureInfo.InvariantCulture)
                 NL_EICO(counter) = Single.Parse(StringArray(3), Globalization.CultureInfo.InvariantCulture)
@@ -227,12 +227,12 @@ Module OpenSave
 
             TempString1 = ldf.ReadLine()
             TempString1 = ldf.ReadLine()
-            StringArray = (ldf.ReadLine().Split(","))
+            StringArray = ldf.ReadLine().Split(",")
             NatGas_CO2EF = Single.Parse(StringArray(0), Globalization.CultureInfo.InvariantCulture)
             NatGas_COEF = Single.Parse(StringArray(1), Globalization.CultureInfo.InvariantCulture)
             NatGas_VOCEF = Single.Parse(StringArray(2), Globalization.CultureInfo.InvariantCulture)
             NatGas_NOxEF = Single.Parse(StringArray(3), Globalization.CultureInfo.InvariantCulture)
-            StringArray = (ldf.ReadLine().Split(","))
+            StringArray = ldf.ReadLine().Split(",")
             Elec_CO2EF = Single.Parse(StringArray(0), Globalization.CultureInfo.InvariantCulture)
             Elec_COEF = Single.Parse(StringArray(1), Globalization.CultureInfo.InvariantCulture)
             Elec_VOCEF = Single.Parse(StringArray(2), Globalization.CultureInfo.InvariantCulture)
@@ -241,7 +241,7 @@ Module OpenSave
             TempString1 = ldf.ReadLine()
             TempString1 = ldf.ReadLine()
             For counter = 1 To 5
-                StringArray = (ldf.ReadLine().Split(","))
+                StringArray = ldf.ReadLine().Split(",")
                 POU_GrndPower(counter) = Single.Parse(StringArray(1), Globalization.CultureInfo.InvariantCulture)
                 POU_CoolingPower(counter) = Single.Parse(StringArray(2), Globalization.CultureInfo.InvariantCulture)
                 POU_HeatingPower(counter) = Single.Parse(StringArray(3), Globalization.CultureInfo.InvariantCulture)
@@ -250,7 +250,7 @@ Module OpenSave
             TempString1 = ldf.ReadLine()
             TempString1 = ldf.ReadLine()
             For counter = 1 To 5
-                StringArray = (ldf.ReadLine().Split(","))
+                StringArray = ldf.ReadLine().Split(",")
                 Central_GrndPower(counter) = Single.Parse(StringArray(1), Globalization.CultureInfo.InvariantCulture)
                 Central_CoolingPower(counter) = Single.Parse(StringArray(2), Globalization.CultureInfo.InvariantCulture)
                 Central_HeatingPower(counter) = Single.Parse(StringArray(3), Globalization.CultureInfo.InvariantCulture)
@@ -259,7 +259,7 @@ Module OpenSave
             TempString1 = ldf.ReadLine()
             TempString1 = ldf.ReadLine()
             For counter = 1 To 5
-                StringArray = (ldf.ReadLine().Split(","))
+                StringArray = ldf.ReadLine().Split(",")
                 CentralBoiler_GrndPower(counter) = Single.Parse(StringArray(1), Globalization.CultureInfo.InvariantCulture)
                 CentralBoiler_CoolingPower(counter) = Single.Parse(StringArray(2), Globalization.CultureInfo.InvariantCulture)
                 CentralBoiler_HeatingPower(counter) = Single.Parse(StringArray(3), Globalization.CultureInfo.InvariantCulture)
@@ -269,7 +269,7 @@ Module OpenSave
             TempString1 = ldf.ReadLine()
             TempString1 = ldf.ReadLine()
             For counter = 1 To 5
-                StringArray = (ldf.ReadLine().Split(","))
+                StringArray = ldf.ReadLine().Split(",")
                 Cap_POUPower_Equip(counter) = Single.Parse(StringArray(1), Globalization.CultureInfo.InvariantCulture)
                 Cap_POUPower_Level1(counter) = Single.Parse(StringArray(2), Globalization.CultureInfo.InvariantCulture)
                 Cap_POUPower_Level2(counter) = Single.Parse(StringArray(3), Globalization.CultureInfo.InvariantCulture)
@@ -280,7 +280,7 @@ Module OpenSave
             ' Reads the central-system capital rows that follow the POU rows directly, with no header
             ' to skip.
             For counter = 1 To 5
-                StringArray = (ldf.ReadLine().Split(","))
+                StringArray = ldf.ReadLine().Split(",")
                 Cap_CentralPower_Equip(counter) = Single.Parse(StringArray(1), Globalization.CultureInfo.InvariantCulture)
                 Cap_CentralPCA_Equip(counter) = Single.Parse(StringArray(2), Globalization.CultureInfo.InvariantCulture)
             Next counter
@@ -288,11 +288,11 @@ Module OpenSave
             TempString1 = ldf.ReadLine()
             TempString1 = ldf.ReadLine()
             For counter = 1 To 12
-                StringArray = (ldf.ReadLine().Split(","))
+                StringArray = ldf.ReadLine().Split(",")
                 ' Kept as the raw text from the file, as SaveFile wrote it.
                 Maint_NumGates(counter) = StringArray(0)
-                Maint_POU(counter) = CSng(Val(StringArray(1)))
-                Maint_Central(counter) = CSng(Val(StringArray(2)))
+                Maint_POU(counter) = Val(StringArray(1))
+                Maint_Central(counter) = Val(StringArray(2))
             Next counter
 
             ' A freshly opened study counts as saved until it is edited.
