@@ -173,9 +173,7 @@ Module Calculate
     ''' engine start are summed. It must run after CalcAPUEmiss, whose per-phase arrays it reads.
     ''' </summary>
     Sub CalcAPUSubsetEmiss()
-        ' VB names are case-insensitive, so CurrStage here is the same variable as the currStage
-        ' used in the loops.
-        Dim CurrStage As Single
+        Dim currStage As Single
         '***First, do cold, neutral, and hot APU subset sums
         For currStage = 1 To 5
             ' Only the two start phases are summed. The Out and In phases are the ones the POU,
@@ -1044,7 +1042,7 @@ Module Calculate
                     ' This is the straight line through (NG1, CF1) and (NG2, CF2). Example: with
                     ' 20 gates, NG1 = 16, NG2 = 24, CF1 = 500 and CF2 = 400, the factor is (100 ×
                     ' (20 − 24) / (16 − 24)) + 400 = 450.
-                    POU_Maint_CostFactor = ((CF1 - CF2) * (NumGates_Total - NG2) / ((NG1 - NG2)) + CF2)
+                    POU_Maint_CostFactor = (CF1 - CF2) * (NumGates_Total - NG2) / (NG1 - NG2) + CF2
                 End If
             Next
         End If
@@ -1112,7 +1110,7 @@ Module Calculate
                     NG2 = Maint_Gates(stage + 1)
                     CF1 = Maint_Central(stage)
                     CF2 = Maint_Central(stage + 1)
-                    Central_Maint_CostFactor = ((CF1 - CF2) * (NumGates_Total - NG2) / ((NG1 - NG2)) + CF2)
+                    Central_Maint_CostFactor = (CF1 - CF2) * (NumGates_Total - NG2) / (NG1 - NG2) + CF2
                 End If
             Next
         End If
@@ -1194,7 +1192,7 @@ Module Calculate
                     NG2 = Maint_Gates(stage + 1)
                     CF1 = Maint_Central(stage)
                     CF2 = Maint_Central(stage + 1)
-                    CentralBoiler_Maint_CostFactor = ((CF1 - CF2) * (NumGates_Total - NG2) / ((NG1 - NG2)) + CF2)
+                    CentralBoiler_Maint_CostFactor = (CF1 - CF2) * (NumGates_Total - NG2) / (NG1 - NG2) + CF2
                 End If
             Next
         End If
