@@ -210,13 +210,12 @@ Module Results
     Public Sub SaveResults()
         ' A writer created with only a path replaces any existing ResultsFile.csv rather than
         ' adding to it.
-        Dim StudyName As System.IO.StreamWriter = New System.IO.StreamWriter(CurDir() & "\ResultsFile.csv")
-        Dim MyFont As New Font("Courier New", 10, FontStyle.Regular)
+        Dim ResultsWriter As New System.IO.StreamWriter(CurDir() & "\ResultsFile.csv")
         ' RText goes out as plain text: a brace in the study title is no format item.
         Try
-            StudyName.WriteLine(RText)
+            ResultsWriter.WriteLine(RText)
         Finally
-            StudyName.Close()
+            ResultsWriter.Close()
         End Try
     End Sub
     Public Sub OpenExcel()

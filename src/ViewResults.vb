@@ -298,12 +298,10 @@ Ender:
     ''' </summary>
     Friend Sub WriteResults(ByVal ResultsPath As String)
         Dim S As StreamWriter
-        Dim monfont As Font
 
         ' Overwrites an existing file at this path. The text is written with the StreamWriter
         ' default encoding, UTF-8.
         S = New StreamWriter(ResultsPath)
-        monfont = New Font("Courier New", 10, FontStyle.Regular)
         ' RText already ends with a line break, so WriteLine adds one more empty line at the end
         ' of the file.
         Try
